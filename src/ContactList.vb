@@ -3,10 +3,11 @@ Public Class ContactList
     Protected C As Integer
     Public Sub AddNewContact()
         ' C counts filled slots 0 to C-1, so after the increment the new contact goes in slot C-1;
-        ' C=3 fills slot 2.
+        ' C=3 fills slot 2. A cancelled read leaves Name Nothing, and the slot is given back.
         C = C + 1
         ContactArr(C - 1) = New ContactInfo
         ContactArr(C - 1).ReadContactInfo()
+        If ContactArr(C - 1).Name Is Nothing Then C = C - 1
     End Sub
 
     Public Sub RemoveContact(ByVal Name As String)

@@ -37,7 +37,7 @@ Public Class ContactJobs
     End Function
 
     <Fact>
-    Public Sub AddShowsEachContactAndCancelLeavesItEmpty()
+    Public Sub AddShowsEachContactAndCancelAddsNone()
         Using Main As New Form1
             Main.Show()
             AddContacts(Main, "Ann|1 Elm St|555-1", "Bob|2 Oak Rd|555-2")
@@ -46,7 +46,7 @@ Public Class ContactJobs
                                                            D.Cancel_Button.PerformClick()
                                                        End Sub)
             Main.AddButton.PerformClick()
-            Assert.Equal({"Ann|1 Elm St|555-1", "Bob|2 Oak Rd|555-2", "||"}, Rows(Main.DataGridView1))
+            Assert.Equal({"Ann|1 Elm St|555-1", "Bob|2 Oak Rd|555-2"}, Rows(Main.DataGridView1))
         End Using
     End Sub
 
